@@ -151,13 +151,13 @@ Module TweakMPE
                 If InStr(theDir.ToString, "~brushImages") = 0 Then 'if not brushImages group
 
                     Dim objSubDirInfo As New System.IO.DirectoryInfo(theDir.FullName)
-                    Dim thefiles() As System.IO.FileInfo = objSubDirInfo.GetFiles
+                    Dim thefiles() As System.IO.FileInfo = Array.FindAll(objSubDirInfo.GetFiles, Function(f) Right(f.Name, 4) = ".mel") 'only .mel files are presets
                     Dim thisGroup As New MPEgroup
-                    thisGroup.Name = theDir.ToString 'Add group to variable
+                    thisGroup.Name = theDir.Name 'Add group to variable
 
                     Dim c As Integer
-                    ' Presets gets one slot per file, so indexes match thefiles. Slots for files
-                    ' that are not .mel stay Nothing. An empty folder gives an empty array.
+                    ' Presets gets one slot per .mel file, so indexes match thefiles. A folder
+                    ' without presets gives an empty array.
                     ReDim thisGroup.Presets(UBound(thefiles))
                     For c = 0 To UBound(thefiles) 'loop files i group
                         If Right(thefiles(c).Name, 4) = ".mel" Then
@@ -253,9 +253,7 @@ Module TweakMPE
         Dim Group As New MPEgroup
         For Each Group In AppSettings.GroupList
             OptionsForm.Group1_Combo.Items.Add(Group.Name)
-            ' The second group combo is filled only if a second group was set when the program
-            ' started.
-            If AppSettings.Category2 <> "" Then OptionsForm.Group2_Combo.Items.Add(Group.Name)
+            OptionsForm.Group2_Combo.Items.Add(Group.Name)
             If Group.Name = AppSettings.Category1 Then
                 For Each Preset In Group.Presets
                     OptionsForm.Preset1_Combo.Items.Add(Preset)
