@@ -24,6 +24,7 @@ Public Class TweakMPETests
         Global.TweakMPE.My.MyProject.Forms.EditorForm = Nothing
         Global.TweakMPE.My.MyProject.Forms.AboutBox = Nothing
         Directory.Delete(Sys, True)
+        Process.Start("rm", "-f """ & Sys & "\Maya Paint Effects.SCR""").WaitForExit()
     End Sub
 
     Private Sub Start(ByVal prefs As String)
@@ -110,7 +111,6 @@ Public Class TweakMPETests
             If File.Exists(args) AndAlso Prefs("args") <> "" Then Exit For
             Threading.Thread.Sleep(100)
         Next
-        File.Delete(Sys & "\Maya Paint Effects.SCR")
         Assert.Equal(Split(Trim(Command)), Split(Prefs("args").Trim))
     End Sub
 
