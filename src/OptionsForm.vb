@@ -81,6 +81,10 @@ Public Class OptionsForm
         ' With Random on, cRandom2_CheckedChanged has already disabled the group and preset
         ' combos, so only the controls still in use are toggled here.
         If cRandom2.Checked Then
+            Label4.Enabled = Enabler
+            Label5.Enabled = Enabler
+            Label6.Enabled = Enabler
+            btn_Edit2.Enabled = Enabler
             cRandom2.Enabled = Enabler
             Force2_Combo.Enabled = Enabler
         Else

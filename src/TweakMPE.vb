@@ -138,7 +138,7 @@ Module TweakMPE
             Next
         Else
             MsgBox("Error: 'MayaPESaver.prf' not found!", 16, Application.ProductName)
-            Application.Exit()
+            End 'Application.Exit() would return and let Main go on
         End If
     End Sub
 
@@ -157,7 +157,7 @@ Module TweakMPE
 
                     Dim c As Integer
                     ' Presets gets one slot per .mel file, so indexes match thefiles. A folder
-                    ' without presets gives an empty array.
+                    ' without presets gives an empty array and is not listed as a group.
                     ReDim thisGroup.Presets(UBound(thefiles))
                     For c = 0 To UBound(thefiles) 'loop files i group
                         If Right(thefiles(c).Name, 4) = ".mel" Then
@@ -166,12 +166,12 @@ Module TweakMPE
                     Next
                     ' The collection is keyed by folder name, and groups keep the order
                     ' GetDirectories returns.
-                    AppSettings.GroupList.Add(thisGroup, (thisGroup.Name)) 'Add groupd collection
+                    If thisGroup.Presets.Length > 0 Then AppSettings.GroupList.Add(thisGroup, (thisGroup.Name)) 'Add groupd collection
                 End If
             Next
         Else
             MsgBox("Error: 'MAYA_PE_PRESETS' not found!", 16, Application.ProductName)
-            Application.Exit()
+            End
         End If
     End Sub
 
@@ -188,7 +188,7 @@ Module TweakMPE
                 .Category2 = ""
                 .PresetName2 = ""
             End If
-            ' Random flags are only ever set here, never cleared.
+            ' Random flags are only set here: cRandom1/2_CheckedChanged clear them when unticked.
             If OptionsForm.cRandom1.Checked Then .Random1 = "1.0000"
             If OptionsForm.cRandom2.Checked Then .Random2 = "1.0000"
             ' A trackbar value of 5 is written as "5.0000". PopulateControls reads it back with
@@ -268,14 +268,14 @@ Module TweakMPE
             End If
         Next
 
-        ' This fills force values -1 to 12, which is 14 items from "Random" to "Moving Orbit".
+        ' This fills force values -1 to 13, which is 15 items from "Random" to "Multi Chaos".
         ' Replace turns the integer into text, so -1 becomes "-1.0000".
         Dim i As Integer = -1
         Do 'fill comboboxes with 'forces'
             OptionsForm.Force1_Combo.Items.Add(ConvertForce(Replace(i, " ", "") & ".0000"))
             OptionsForm.Force2_Combo.Items.Add(ConvertForce(Replace(i, " ", "") & ".0000"))
             i = i + 1
-        Loop Until i > 12
+        Loop Until i > 13
 
         With AppSettings
             If .Background = "0.0000" Then

@@ -8,7 +8,7 @@ Public Class TweakMPETests
     Private Form As OptionsForm
 
     Public Sub New()
-        For Each preset In {"A/a1.mel", "A/a2.mel", "A/readme.txt", "B/b1.mel", "~brushImages/x.mel"}
+        For Each preset In {"A/a1.mel", "A/a2.mel", "A/readme.txt", "B/b1.mel", "C/readme.txt", "~brushImages/x.mel"}
             Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(Sys, "MAYA_PE_PRESETS", preset)))
             File.WriteAllText(Path.Combine(Sys, "MAYA_PE_PRESETS", preset), "text of " & preset)
         Next
