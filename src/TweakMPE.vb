@@ -160,9 +160,7 @@ Module TweakMPE
                     ' without presets gives an empty array and is not listed as a group.
                     ReDim thisGroup.Presets(UBound(thefiles))
                     For c = 0 To UBound(thefiles) 'loop files i group
-                        If Right(thefiles(c).Name, 4) = ".mel" Then
-                            thisGroup.Presets(c) = Left(thefiles(c).Name, Len(thefiles(c).Name) - 4) 'Add file(preset) to group
-                        End If
+                        thisGroup.Presets(c) = Left(thefiles(c).Name, Len(thefiles(c).Name) - 4) 'Add file(preset) to group
                     Next
                     ' The collection is keyed by folder name, and groups keep the order
                     ' GetDirectories returns.
