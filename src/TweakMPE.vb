@@ -137,7 +137,7 @@ Module TweakMPE
                 End With
             Next
         Else
-            MsgBox("Error: 'MayaPESaver.prf' not found!", 16, Application.ProductName)
+            MsgBox("Error: 'MayaPESaver.prf' not found!", MsgBoxStyle.Critical, Application.ProductName)
             End 'Application.Exit() would return and let Main go on
         End If
     End Sub
@@ -168,7 +168,7 @@ Module TweakMPE
                 End If
             Next
         Else
-            MsgBox("Error: 'MAYA_PE_PRESETS' not found!", 16, Application.ProductName)
+            MsgBox("Error: 'MAYA_PE_PRESETS' not found!", MsgBoxStyle.Critical, Application.ProductName)
             End
         End If
     End Sub
