@@ -144,14 +144,13 @@ Module TweakMPE
 
     Public Sub ReadFolders()
         If My.Computer.FileSystem.DirectoryExists(SYSpath & "\MAYA_PE_PRESETS") Then
-            Dim objDirInfo As New System.IO.DirectoryInfo((SYSpath & "\MAYA_PE_PRESETS"))
+            Dim objDirInfo As New System.IO.DirectoryInfo(SYSpath & "\MAYA_PE_PRESETS")
             For Each theDir As System.IO.DirectoryInfo In objDirInfo.GetDirectories 'loop groups
 
                 ' This skips any folder whose name contains "~brushImages".
                 If InStr(theDir.ToString, "~brushImages") = 0 Then 'if not brushImages group
 
-                    Dim objSubDirInfo As New System.IO.DirectoryInfo(theDir.FullName)
-                    Dim thefiles() As System.IO.FileInfo = Array.FindAll(objSubDirInfo.GetFiles, Function(f) Right(f.Name, 4) = ".mel") 'only .mel files are presets
+                    Dim thefiles() As System.IO.FileInfo = Array.FindAll(theDir.GetFiles, Function(f) Right(f.Name, 4) = ".mel") 'only .mel files are presets
                     Dim thisGroup As New MPEgroup
                     thisGroup.Name = theDir.Name 'Add group to variable
 
@@ -164,7 +163,7 @@ Module TweakMPE
                     Next
                     ' The collection is keyed by folder name, and groups keep the order
                     ' GetDirectories returns.
-                    If thisGroup.Presets.Length > 0 Then AppSettings.GroupList.Add(thisGroup, (thisGroup.Name)) 'Add groupd collection
+                    If thisGroup.Presets.Length > 0 Then AppSettings.GroupList.Add(thisGroup, thisGroup.Name) 'Add groupd collection
                 End If
             Next
         Else
@@ -174,7 +173,7 @@ Module TweakMPE
     End Sub
 
     Public Sub SaveMPEsettings() 'Save MPE prefs to file
-        Dim newprefs As String = "asdf"
+        Dim newprefs As String
         With AppSettings
             'get the first level control data and put it in variables
             .Category1 = OptionsForm.Group1_Combo.SelectedItem
@@ -248,7 +247,7 @@ Module TweakMPE
     End Sub
 
     Public Sub PopulateControls() 'Populate list boxes
-        Dim Group As New MPEgroup
+        Dim Group As MPEgroup
         For Each Group In AppSettings.GroupList
             OptionsForm.Group1_Combo.Items.Add(Group.Name)
             OptionsForm.Group2_Combo.Items.Add(Group.Name)
@@ -267,11 +266,11 @@ Module TweakMPE
         Next
 
         ' This fills force values -1 to 13, which is 15 items from "Random" to "Multi Chaos".
-        ' Replace turns the integer into text, so -1 becomes "-1.0000".
+        ' The integer is joined as text, so -1 becomes "-1.0000".
         Dim i As Integer = -1
         Do 'fill comboboxes with 'forces'
-            OptionsForm.Force1_Combo.Items.Add(ConvertForce(Replace(i, " ", "") & ".0000"))
-            OptionsForm.Force2_Combo.Items.Add(ConvertForce(Replace(i, " ", "") & ".0000"))
+            OptionsForm.Force1_Combo.Items.Add(ConvertForce(i & ".0000"))
+            OptionsForm.Force2_Combo.Items.Add(ConvertForce(i & ".0000"))
             i = i + 1
         Loop Until i > 13
 
@@ -350,18 +349,8 @@ Module TweakMPE
         Dim targBitmap As Integer
         Dim sourceDC As Integer
         Dim sourceBmapObj As Integer
-        Dim result As Integer
-        Dim driverNameStr As String
-        Dim deviceNameStr As String
-        Dim outputStr As String
-        Dim devModeStr As String
 
-        driverNameStr = "DISPLAY"
-        deviceNameStr = ""
-        outputStr = ""
-        devModeStr = ""
-
-        targDC = CreateDC(driverNameStr, deviceNameStr, outputStr, devModeStr)
+        targDC = CreateDC("DISPLAY", "", "", "")
         sourceDC = CreateCompatibleDC(targDC)
         ' GetDeviceCaps indexes 8 and 10 are HORZRES and VERTRES, the screen width and height in
         ' pixels.
@@ -370,18 +359,16 @@ Module TweakMPE
         targBitmap = CreateCompatibleBitmap(targDC, FW, FH)
 
         sourceBmapObj = SelectObject(sourceDC, targBitmap)
-        result = BitBlt(sourceDC, 0, 0, FW, FH, targDC, 0, 0, SRCCOPY)
+        BitBlt(sourceDC, 0, 0, FW, FH, targDC, 0, 0, SRCCOPY)
         ' Selecting the old object back frees the bitmap from the memory DC before the DCs are
         ' deleted. The return value is the bitmap handle.
         targBitmap = SelectObject(sourceDC, sourceBmapObj)
-        result = DeleteDC(targDC)
-        result = DeleteDC(sourceDC)
-
-        Dim CBit As New System.IntPtr(targBitmap)
+        DeleteDC(targDC)
+        DeleteDC(sourceDC)
 
         ' Image.FromHbitmap builds its own GDI+ copy, so the GDI bitmap can be deleted right
         ' after.
-        Clipboard.SetImage(Image.FromHbitmap(CBit))
+        Clipboard.SetImage(Image.FromHbitmap(New System.IntPtr(targBitmap)))
         DeleteObject(targBitmap)
     End Sub
 
