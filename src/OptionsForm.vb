@@ -62,7 +62,7 @@ Public Class OptionsForm
         cCopyDesktop.Enabled = True
     End Sub
 
-    Private Sub tbSpeed_scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbSpeed.Scroll
+    Private Sub tbSpeed_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbSpeed.Scroll
         ' Scroll fires only on user moves, so a Value set in code does not refresh this label.
         lSpeed.Text = tbSpeed.Value
     End Sub
@@ -128,11 +128,11 @@ Public Class OptionsForm
     End Sub
 
     Private Sub Group2_Combo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Group2_Combo.SelectedIndexChanged
-        Dim group1 As MPEgroup = AppSettings.GroupList(Group2_Combo.SelectedItem)
+        Dim group2 As MPEgroup = AppSettings.GroupList(Group2_Combo.SelectedItem)
         Dim presetitem As String
 
         Preset2_Combo.Items.Clear()
-        For Each presetitem In group1.Presets
+        For Each presetitem In group2.Presets
             Preset2_Combo.Items.Add(presetitem)
         Next
         Preset2_Combo.SelectedItem = Preset2_Combo.Items(0)

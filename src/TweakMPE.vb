@@ -70,11 +70,11 @@ Module TweakMPE
     Public Sub runMPE()
         If My.Computer.FileSystem.FileExists(SYSpath & "\Maya Paint Effects.SCR") Then
 
-            ' Random picks run before the screensaver starts. RamdomizePreset saves the preference
+            ' Random picks run before the screensaver starts. RandomizePreset saves the preference
             ' file, which is where the screensaver reads the chosen preset.
-            If AppSettings.Random1 = "1.0000" Then RamdomizePreset("1") 'Pick a random preset on startup
+            If AppSettings.Random1 = "1.0000" Then RandomizePreset("1") 'Pick a random preset on startup
             ' The second slot is randomized only when a second group is in use.
-            If AppSettings.Category2 <> "" And AppSettings.Random2 = "1.0000" Then RamdomizePreset("2") 'Pick a random preset on startup
+            If AppSettings.Category2 <> "" And AppSettings.Random2 = "1.0000" Then RandomizePreset("2") 'Pick a random preset on startup
 
             If AppSettings.UseDesktop = "1.0000" Then CaptureDesktop()
 
@@ -341,35 +341,34 @@ Module TweakMPE
     End Sub
 
     ''' <summary>
-    ''' This copies the primary screen to the clipboard as a bitmap. targDC is the screen DC and
-    ''' sourceDC is the memory DC.
+    ''' This copies the primary screen to the clipboard as a bitmap.
     ''' </summary>
     Public Sub CaptureDesktop()
-        Dim targDC As Integer
-        Dim targBitmap As Integer
-        Dim sourceDC As Integer
-        Dim sourceBmapObj As Integer
+        Dim screenDC As Integer
+        Dim screenBitmap As Integer
+        Dim memoryDC As Integer
+        Dim oldBitmap As Integer
 
-        targDC = CreateDC("DISPLAY", "", "", "")
-        sourceDC = CreateCompatibleDC(targDC)
+        screenDC = CreateDC("DISPLAY", "", "", "")
+        memoryDC = CreateCompatibleDC(screenDC)
         ' GetDeviceCaps indexes 8 and 10 are HORZRES and VERTRES, the screen width and height in
         ' pixels.
-        FW = GetDeviceCaps(targDC, 8)
-        FH = GetDeviceCaps(targDC, 10)
-        targBitmap = CreateCompatibleBitmap(targDC, FW, FH)
+        FW = GetDeviceCaps(screenDC, 8)
+        FH = GetDeviceCaps(screenDC, 10)
+        screenBitmap = CreateCompatibleBitmap(screenDC, FW, FH)
 
-        sourceBmapObj = SelectObject(sourceDC, targBitmap)
-        BitBlt(sourceDC, 0, 0, FW, FH, targDC, 0, 0, SRCCOPY)
+        oldBitmap = SelectObject(memoryDC, screenBitmap)
+        BitBlt(memoryDC, 0, 0, FW, FH, screenDC, 0, 0, SRCCOPY)
         ' Selecting the old object back frees the bitmap from the memory DC before the DCs are
         ' deleted. The return value is the bitmap handle.
-        targBitmap = SelectObject(sourceDC, sourceBmapObj)
-        DeleteDC(targDC)
-        DeleteDC(sourceDC)
+        screenBitmap = SelectObject(memoryDC, oldBitmap)
+        DeleteDC(screenDC)
+        DeleteDC(memoryDC)
 
         ' Image.FromHbitmap builds its own GDI+ copy, so the GDI bitmap can be deleted right
         ' after.
-        Clipboard.SetImage(Image.FromHbitmap(New System.IntPtr(targBitmap)))
-        DeleteObject(targBitmap)
+        Clipboard.SetImage(Image.FromHbitmap(New System.IntPtr(screenBitmap)))
+        DeleteObject(screenBitmap)
     End Sub
 
     ''' <summary>
@@ -462,7 +461,7 @@ Module TweakMPE
         End If
     End Sub
 
-    Public Sub RamdomizePreset(ByVal sGroup As String) 'Rolls a preset in the selected controll box to load.
+    Public Sub RandomizePreset(ByVal sGroup As String) 'Rolls a preset in the selected controll box to load.
         ' Randomize seeds from the system timer, so each run picks differently.
         Randomize()
         ' This gives 1 to Count, matching the collection's 1-based indexing. With Count 5 and Rnd
