@@ -148,7 +148,7 @@ Module TweakMPE
             For Each theDir As System.IO.DirectoryInfo In objDirInfo.GetDirectories 'loop groups
 
                 ' This skips any folder whose name contains "~brushImages".
-                If InStr(theDir.ToString, "~brushImages") = 0 Then 'if not brushImages group
+                If InStr(theDir.Name, "~brushImages") = 0 Then 'if not brushImages group
 
                     Dim thefiles() As System.IO.FileInfo = Array.FindAll(theDir.GetFiles, Function(f) Right(f.Name, 4) = ".mel") 'only .mel files are presets
                     Dim thisGroup As New MPEgroup
