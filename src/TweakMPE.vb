@@ -465,7 +465,7 @@ Module TweakMPE
         ' Randomize seeds from the system timer, so each run picks differently.
         Randomize()
         ' This gives 1 to Count, matching the collection's 1-based indexing. With Count 5 and Rnd
-        ' 0.99, Int(5.95) is 5. An empty collection gives 0, which Item rejects.
+        ' 0.99, Int(5.95) is 5. An empty collection gives 1, which Item rejects.
         Dim iRndGroup As Integer = Int(AppSettings.GroupList.Count * Rnd() + 1) 'pick random group
         Dim Group As MPEgroup = AppSettings.GroupList.Item(iRndGroup)
         ' This gives 1 to Length, and 1 is subtracted below for the zero-based array.
