@@ -1,5 +1,3 @@
-Imports System.Runtime.InteropServices
-
 Module TweakMPE
 
     Public Class MPEgroup
