@@ -78,27 +78,20 @@ Public Class OptionsForm
     Private Sub cUseGroup2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cUseGroup2.CheckedChanged
         Dim Enabler As Boolean = cUseGroup2.Checked
 
-        ' With Random on, cRandom2_CheckedChanged has already disabled the group and preset
-        ' combos, so only the controls still in use are toggled here.
-        If cRandom2.Checked Then
-            Label4.Enabled = Enabler
-            Label5.Enabled = Enabler
-            Label6.Enabled = Enabler
-            btn_Edit2.Enabled = Enabler
-            cRandom2.Enabled = Enabler
-            Force2_Combo.Enabled = Enabler
-        Else
-            Label4.Enabled = Enabler
-            Label5.Enabled = Enabler
-            Label6.Enabled = Enabler
+        Label4.Enabled = Enabler
+        Label5.Enabled = Enabler
+        Label6.Enabled = Enabler
 
+        ' With Random on, cRandom2_CheckedChanged has already disabled the group and preset
+        ' combos, so they are toggled only without it.
+        If Not cRandom2.Checked Then
             Group2_Combo.Enabled = Enabler
             Preset2_Combo.Enabled = Enabler
-            Force2_Combo.Enabled = Enabler
-
-            btn_Edit2.Enabled = Enabler
-            cRandom2.Enabled = Enabler
         End If
+        Force2_Combo.Enabled = Enabler
+
+        btn_Edit2.Enabled = Enabler
+        cRandom2.Enabled = Enabler
 
         ' An empty selection is Nothing, which VB treats as equal to "", so this catches a combo
         ' with no choice yet. Items(0) throws if the list is empty. Setting the group also raises
